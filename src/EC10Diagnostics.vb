@@ -672,9 +672,9 @@ oops:
         FileClose(2)
         FileClose(3)
 
-        ' Me.Close raises the Closing handler, so the user is still asked to confirm before End.
+        ' Me.Close raises the Closing handler, which asks the user to confirm and ends the program
+        ' on Yes.
         Me.Close()                      ' ** End the program
-        End
 
     End Sub
     Private Sub EC10Diagnostics_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
