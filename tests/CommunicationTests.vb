@@ -13,6 +13,17 @@ Public Class CommunicationTests
         Assert.True(Ui.WaitFor(Function() form.commIndicator.Text = "NOT COMMUNICATING"))
     End Sub
 
+    ''' <summary>Starts the program and the link, does the test's work while communicating, then finishes.</summary>
+    Friend Shared Sub WhileCommunicating(work As Action(Of EC10Diagnostics))
+        Dim form As EC10Diagnostics = Ui.StartProgram()
+        StartComm(form)
+        Try
+            work(form)
+        Finally
+            FinishComm(form)
+        End Try
+    End Sub
+
     Private Shared Sub AssertDisconnected(form As EC10Diagnostics)
         Ui.Invoke(Sub()
                       Assert.False(form.SerialPort1.IsOpen)
@@ -45,9 +56,7 @@ Public Class CommunicationTests
     <Fact>
     Sub StartComm_OpensThePort_SendsPurgeThenVersionRequestThenThePollCycle()
         Using link As New Link()
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() link.Received.Count >= 32))
                 Assert.Equal(New Byte() {&HAD, 175, 2, 3, 4, 5, 6, 7, 20, 21, 22, 23, 27, 30, 31, 32, 33, 37, 38, 39, 40, 42, 43, 47, 48, 49, 50, 51, 165, 161, 169, 1}, link.Received.Take(32))
                 Ui.Invoke(Sub()
@@ -58,9 +67,7 @@ Public Class CommunicationTests
                               Assert.False(form.StartComm.Enabled OrElse form.DetectCOMPort.Enabled OrElse form.MenuExit.Enabled OrElse form.FinishLog.Enabled)
                               Assert.True(form.mag_pickup.Enabled AndAlso form.Lambda.Enabled AndAlso form.GenFrequency.Enabled)
                           End Sub)
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -73,9 +80,7 @@ Public Class CommunicationTests
                     {42, 5}, {43, 4294967286L}, {47, 4294967291L}, {48, 0}, {49, 65526}, {50, 20}, {51, 65526}, {161, 65436}, {169, 60}}
                 link.Readings(reading.Key) = reading.Value
             Next
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() form.mag_pickup.Text <> ""))
                 Ui.Invoke(Sub()
                               Assert.Equal({"1800", "60.0", "-1", "120", "35", "101.3", "2450", "-1", "15", "-10", "14.0", "25", "77.0", "13.8",
@@ -90,9 +95,7 @@ Public Class CommunicationTests
                                             form.engTempComp.Text, form.mainFuelComp.Text, form.ShortTermTrim.Text, form.FrequencyOption.Text})
                               Assert.Equal(Color.Red, form.CloseLoop.ForeColor)
                           End Sub)
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -142,9 +145,7 @@ Public Class CommunicationTests
     <Fact>
     Sub SignedReadings_TurnNegativeFromTheTopBitOn()
         Using link As New Link()
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 AssertShown(link, 2, 2147483647, Function() form.dterm.Text, "2147483647")
                 AssertShown(link, 2, 2147483648L, Function() form.dterm.Text, "-2147483648")
                 AssertShown(link, 7, 32767, Function() form.stepperPositionCnt.Text, "32767")
@@ -153,9 +154,7 @@ Public Class CommunicationTests
                 AssertShown(link, 47, 5, Function() form.LambdaPWTrim.Text, "0.5")
                 AssertShown(link, 51, 15, Function() form.mainFuelComp.Text, "1.5")
                 AssertShown(link, 161, 250, Function() form.ShortTermTrim.Text, "2.50")
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -163,9 +162,7 @@ Public Class CommunicationTests
     Sub ChangedReadings_ReplaceTheShownValues()
         Using link As New Link()
             link.Readings(1) = 1800
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() form.mag_pickup.Text = "1800"))
                 AssertShown(link, 1, 1500, Function() form.mag_pickup.Text & " " & form.GenFrequency.Text, "1500 50.0")
                 AssertShown(link, 5, 1000, Function() form.pressure.Text, "100.0")
@@ -174,9 +171,7 @@ Public Class CommunicationTests
                 AssertShown(link, 22, 65526, Function() form.AirTemperature.Text & " " & form.AirTemperatureF.Text, "-10 14.0")
                 AssertShown(link, 23, 120, Function() form.BatteryVoltage.Text, "12.0")
                 AssertShown(link, 27, 50, Function() form.OilPressure.Text & " " & form.OilPressureB.Text, "50 3.5")
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -185,18 +180,14 @@ Public Class CommunicationTests
         Using link As New Link()
             link.Readings(33) = 1
             link.Readings(37) = 985
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() form.Lambda.Text = "0.985"))
                 AssertShown(link, 37, 65535, Function() form.Lambda.Text, "Invalid")
                 AssertShown(link, 37, 65534, Function() form.Lambda.Text, "Cooling")
                 AssertShown(link, 37, 65533, Function() form.Lambda.Text, "Warming")
                 AssertShown(link, 37, 65532, Function() form.Lambda.Text, "Ramping")
                 AssertShown(link, 37, 1000, Function() form.Lambda.Text, "1.000")
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -205,15 +196,11 @@ Public Class CommunicationTests
         Using link As New Link()
             link.Readings(48) = 1
             link.Readings(169) = 50
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            StartComm(form)
-            Try
+            WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() form.CloseLoop.Text = "Running Closed Loop PI Control" AndAlso form.CloseLoop.ForeColor = Color.Green))
                 Assert.True(Ui.WaitFor(Function() form.FrequencyOption.Text = "50 Hz"))
                 AssertShown(link, 169, 55, Function() form.FrequencyOption.Text, "Unknown")
-            Finally
-                FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 

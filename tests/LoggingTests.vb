@@ -42,9 +42,7 @@ Public Class LoggingTests
             link.Readings(1) = 1800
             link.Readings(5) = 1013
             link.Readings(169) = 60
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            CommunicationTests.StartComm(form)
-            Try
+            CommunicationTests.WhileCommunicating(Sub(form)
                 Assert.True(Ui.WaitFor(Function() form.mag_pickup.Text = "1800"))
                 StartLog(form, file)
                 Ui.Invoke(Sub()
@@ -58,9 +56,7 @@ Public Class LoggingTests
                           End Sub)
                 Thread.Sleep(1000)
                 Ui.Invoke(Sub() form.FinishLog.PerformClick())
-            Finally
-                CommunicationTests.FinishComm(form)
-            End Try
+            End Sub)
         End Using
         Dim lines As String() = IO.File.ReadAllLines(file)
         IO.File.Delete(file)
@@ -83,15 +79,11 @@ Public Class LoggingTests
     <Fact>
     Sub StartLog_Cancelled_WritesNothingAndChangesNothing()
         Using link As New Link()
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            CommunicationTests.StartComm(form)
-            Try
+            CommunicationTests.WhileCommunicating(Sub(form)
                 StartLog(form, Nothing)
                 Assert.False(IO.File.Exists(Path.Combine(Environment.CurrentDirectory, "EC10 Data Log.csv")))
                 AssertNotLogging(form)
-            Finally
-                CommunicationTests.FinishComm(form)
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -99,9 +91,7 @@ Public Class LoggingTests
     Sub FinishLog_StopsTheRows_AndClosesTheFile()
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
         Using link As New Link()
-            Dim form As EC10Diagnostics = Ui.StartProgram()
-            CommunicationTests.StartComm(form)
-            Try
+            CommunicationTests.WhileCommunicating(Sub(form)
                 StartLog(form, file)
                 Thread.Sleep(700)
                 Ui.Invoke(Sub() form.FinishLog.PerformClick())
@@ -112,11 +102,9 @@ Public Class LoggingTests
                     Assert.Equal(length, closed.Length)
                 End Using
                 Assert.EndsWith("""Gen. Frequency (Hz)""", IO.File.ReadAllLines(file)(4))
-            Finally
-                CommunicationTests.FinishComm(form)
-                IO.File.Delete(file)
-            End Try
+            End Sub)
         End Using
+        IO.File.Delete(file)
     End Sub
 
 End Class
