@@ -36,7 +36,7 @@ Public Class EC10Diagnostics
         Lib "kernel32" (ByVal nCid As Long, _
     ByVal nFunc As Long) As Long
 
-    Private Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Private Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Private Sub EC10Diagnostics_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
