@@ -255,8 +255,8 @@ Public Class EC10Diagnostics
                 Exit Sub
             End If
 
-            ' DoEvents keeps the form responsive and lets the pending Invoke from sDataReceived
-            ' run. Without it, the serial thread would block forever.
+            ' DoEvents keeps the form responsive and lets the frames handed on by sDataReceived be
+            ' parsed. Without it, no reading would be shown.
             Application.DoEvents()
 
             ' Do nothing until clock time of one loop time has elapsed
@@ -309,13 +309,13 @@ Public Class EC10Diagnostics
         ' dropped.
         On Error GoTo oops
 
-        ' Invoke is synchronous, so the serial thread waits here until the UI thread has parsed
-        ' this frame. That keeps the next Read from overwriting the shared sData buffer mid-parse.
-        ' The UI thread services the call during the Application.DoEvents calls in TimedCode.
+        ' BeginInvoke does not wait for the UI thread, which may be closing the port, so the serial
+        ' thread hands on a copy of the frame that the next Read can't overwrite mid-parse.
+        ' The UI thread parses it during the Application.DoEvents calls in TimedCode.
         If Me.InvokeRequired Then
             Dim d As New SetByteCallBack(AddressOf sDataReceived)
 
-            Me.Invoke(d, New Object() {sData})
+            Me.BeginInvoke(d, New Object() {sData.Clone()})
             Exit Sub
 
         End If

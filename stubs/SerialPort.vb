@@ -26,6 +26,9 @@ Namespace Global.System.IO.Ports
         Private fd As Integer = -1
         ' A new object for each Open, so that the watcher of an earlier opening stops.
         Private opening As Object
+        ' DataReceived is raised, and the port closed, under this lock, so that Close waits for a
+        ' running handler to return, as Windows' SerialPort does.
+        Private ReadOnly raising As New Object()
 
         Public Event DataReceived As SerialDataReceivedEventHandler
 
@@ -65,9 +68,11 @@ Namespace Global.System.IO.Ports
         End Sub
 
         Public Sub Close()
-            opening = Nothing
-            close_serial(fd)
-            fd = -1
+            SyncLock raising
+                opening = Nothing
+                close_serial(fd)
+                fd = -1
+            End SyncLock
         End Sub
 
         Public Sub Write(text As String)
@@ -85,11 +90,14 @@ Namespace Global.System.IO.Ports
 
         Private Sub WatchReceived(watched As Object)
             Do While opening Is watched
-                If get_bytes_in_buffer(fd, 1) >= ReceivedBytesThreshold Then
-                    RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs())
-                Else
-                    Threading.Thread.Sleep(1)
-                End If
+                Dim raised As Boolean = False
+                SyncLock raising
+                    If opening Is watched AndAlso get_bytes_in_buffer(fd, 1) >= ReceivedBytesThreshold Then
+                        RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs())
+                        raised = True
+                    End If
+                End SyncLock
+                If Not raised Then Threading.Thread.Sleep(1)
             Loop
         End Sub
 
