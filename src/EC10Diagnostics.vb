@@ -284,12 +284,12 @@ Public Class EC10Diagnostics
 
         If SerialPort1.BytesToRead = SerialPort1.ReceivedBytesThreshold Then
             SerialPort1.Read(sData, 0, 6)
+            sDataReceived(sData)
         Else
             SerialPort1.DiscardInBuffer()                  'clear out the serial input buffer if the number of characters in the input buffer doesn't match
         End If
 
 
-        sDataReceived(sData)
     End Sub
 
     Private Sub sDataReceived(ByVal sData() As Byte)
