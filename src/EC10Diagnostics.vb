@@ -201,12 +201,13 @@ Public Class EC10Diagnostics
 
             If (ClosePort = False) Then CommTick()       ' ** See if any data to send or recieve
             ' Closing the port here, between CommTick calls, avoids closing it while a pass is
-            ' still using it. After this, the menus and display controls go back to the
-            ' disconnected state.
+            ' still using it. After this, an active data log is finished, and the menus and display
+            ' controls go back to the disconnected state.
             If (ClosePort = True) Then
                 If (SerialPort1.IsOpen = True) Then
                     SerialPort1.Close()
                 End If
+                FinishLog_Click(FinishLog, EventArgs.Empty)
                 StartComm.Enabled = True
                 FinishComm.Enabled = False
                 DetectCOMPort.Enabled = True
