@@ -76,8 +76,9 @@ Public Class ProgramTests
         Ui.Invoke(Sub() Global.EC10Diagnostics.My.MyProject.Forms.EC10Diagnostics = Nothing)
         Using link As New Link(), program As Process = Process.Start(New ProcessStartInfo("mono", "EC10Diagnostics.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
             Try
-                Xdotool("search --sync --onlyvisible --name ""^EC10 Diagnostics Part"" windowfocus --sync key ctrl+x")
-                Xdotool("search --sync --onlyvisible --name ""^Confirm$"" windowfocus --sync key Return")
+                ' Keys are sent to the window itself: a key typed on the display could reach the tests' own windows.
+                Xdotool("search --sync --onlyvisible --name ""^EC10 Diagnostics Part"" key --window %1 ctrl+x")
+                Xdotool("search --sync --onlyvisible --name ""^Confirm$"" key --window %1 Return")
                 Assert.True(program.WaitForExit(10000), "The program did not end.")
                 Assert.Equal(0, program.ExitCode)
             Finally
