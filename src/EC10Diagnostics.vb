@@ -323,19 +323,19 @@ Public Class EC10Diagnostics
 
 
         CommCount = 0
-        Index = Val(sData(0))
+        Index = sData(0)
 
         ' Indexes 1-63 and 160-191 carry a 32-bit unsigned value in bytes 1-4, low byte first.
         ' Example: bytes 01 10 27 00 00 give Data1 = 0x2710 = 10000. Data1 is a Double, so the
         ' full range up to 4294967295 stays exact. For other indexes Data1 stays 0.
         If ((Index >= 1 And Index < 64) Or (Index >= 160 And Index < 192)) Then
-            Data1 = Val(sData(4))
+            Data1 = sData(4)
             Data1 = Data1 * 256
-            Data1 = Data1 + Val(sData(3))
+            Data1 = Data1 + sData(3)
             Data1 = Data1 * 256
-            Data1 = Data1 + Val(sData(2))
+            Data1 = Data1 + sData(2)
             Data1 = Data1 * 256
-            Data1 = Data1 + Val(sData(1))
+            Data1 = Data1 + sData(1)
 
         End If
 
@@ -346,16 +346,16 @@ Public Class EC10Diagnostics
             Dim magnitude As Long
             Dim magnitude1 As Long
 
-            magnitude = Val(sData(1))
-            magnitude1 = Val(sData(3))
+            magnitude = sData(1)
+            magnitude1 = sData(3)
             magnitude1 = magnitude1 * 256
-            magnitude1 = magnitude1 + Val(sData(2))
+            magnitude1 = magnitude1 + sData(2)
             If (magnitude1 >= 32768) Then
                 magnitude1 = magnitude1 - 65536
             End If
-            magnitude = Val(sData(5))
+            magnitude = sData(5)
             magnitude = magnitude * 256
-            magnitude = magnitude + Val(sData(4))
+            magnitude = magnitude + sData(4)
 
             Data2 = magnitude1
             Data3 = magnitude
