@@ -63,10 +63,7 @@ Public Class EC10Diagnostics
     ''' difference matters.
     ''' </summary>
     Public Function CurrentTime() As Long
-        Dim CurrentTimeCnt As Long
-
-        CurrentTimeCnt = timeGetTime()
-        CurrentTime = CurrentTimeCnt
+        CurrentTime = timeGetTime()
 
     End Function
 
@@ -343,22 +340,15 @@ Public Class EC10Diagnostics
         ' in Data2 and bytes 4-5 as an unsigned 16-bit value in Data3, low byte first. Example:
         ' bytes 2-3 = FE FF give 65534 - 65536 = -2.
         If (Index = 77) Then  'Version_Number
-            Dim magnitude As Long
-            Dim magnitude1 As Long
-
-            magnitude = sData(1)
-            magnitude1 = sData(3)
-            magnitude1 = magnitude1 * 256
-            magnitude1 = magnitude1 + sData(2)
-            If (magnitude1 >= 32768) Then
-                magnitude1 = magnitude1 - 65536
+            Data2 = sData(3)
+            Data2 = Data2 * 256
+            Data2 = Data2 + sData(2)
+            If (Data2 >= 32768) Then
+                Data2 = Data2 - 65536
             End If
-            magnitude = sData(5)
-            magnitude = magnitude * 256
-            magnitude = magnitude + sData(4)
-
-            Data2 = magnitude1
-            Data3 = magnitude
+            Data3 = sData(5)
+            Data3 = Data3 * 256
+            Data3 = Data3 + sData(4)
         End If
 
         ' Display and log values received
@@ -560,12 +550,10 @@ Public Class EC10Diagnostics
                     LambdaITerm.Text = Data1
                 End If
             Case 47         'LambdaPWTrim
-                Dim magnitude As Long
                 ' The trim is signed 32-bit in tenths. Example: 4294967291 is -5 and shows as
                 ' -0.5.
                 If (Data1 >= 2147483648) Then
-                    magnitude = Data1 - 4294967296
-                    LambdaPWTrim.Text = Format(magnitude / 10, "0.0")
+                    LambdaPWTrim.Text = Format((Data1 - 4294967296) / 10, "0.0")
                 Else
                     LambdaPWTrim.Text = Format(Data1 / 10, "0.0")
                 End If
@@ -580,19 +568,13 @@ Public Class EC10Diagnostics
                 End If
             Case 49         'airTempComp
                 If (Data1 >= 32768) Then
-                    Dim magnitude As Long
-
-                    magnitude = Data1 - 65536
-                    airTempComp.Text = magnitude
+                    airTempComp.Text = Data1 - 65536
                 Else
                     airTempComp.Text = Data1
                 End If
             Case 50         'engTempComp
                 If (Data1 >= 32768) Then
-                    Dim magnitude As Long
-
-                    magnitude = Data1 - 65536
-                    engTempComp.Text = magnitude
+                    engTempComp.Text = Data1 - 65536
                 Else
                     engTempComp.Text = Data1
                 End If
@@ -600,10 +582,7 @@ Public Class EC10Diagnostics
                 ' The fuel comp is signed 16-bit in tenths. Example: 65526 is -10 and shows as
                 ' -1.0.
                 If (Data1 >= 32768) Then
-                    Dim magnitude As Long
-
-                    magnitude = Data1 - 65536
-                    mainFuelComp.Text = Format(magnitude / 10, "0.0")
+                    mainFuelComp.Text = Format((Data1 - 65536) / 10, "0.0")
                 Else
                     mainFuelComp.Text = Format(Data1 / 10, "0.0")
                 End If
