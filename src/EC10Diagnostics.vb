@@ -25,7 +25,7 @@ Public Class EC10Diagnostics
     Delegate Sub SetByteCallBack(ByVal sData() As Byte)
     Private RecordData As Boolean
     Private sData() As Byte = New Byte() {0, 1, 2, 3, 4, 5}
-    Dim newCode As System.Text.Encoding = System.Text.Encoding.Default
+    Dim PortEncoding As System.Text.Encoding = System.Text.Encoding.Default
 
     Public outgoing_command_waiting As Byte
     Public outgoing_command_type As Byte
@@ -76,7 +76,7 @@ Public Class EC10Diagnostics
 
 
     End Sub
-    Private Sub StartCommToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartComm.Click
+    Private Sub StartComm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartComm.Click
         ' **  opens selected com port and starts activity
         ' ** sends the purge code to the interface to clear out the UART FIFO buffer of all characters 
         ' **   all subsequent characters are serial data which need to be parsed
@@ -97,7 +97,7 @@ Public Class EC10Diagnostics
 
         ' The encoding must be set before the purge character is written so it is converted with
         ' this encoding.
-        SerialPort1.Encoding = newCode
+        SerialPort1.Encoding = PortEncoding
         SerialPort1.PortName = ListBox1.SelectedItem
         SerialPort1.Open()                                    ' Open the COM Port
 
